@@ -1,0 +1,32 @@
+Imports imagedownloader.My
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub FirstRunSetsUpTheTrialAndTheDownloadFolder()
+        MySettings.Default.clientnumber = 0
+        Dim sessionBefore As Integer = MySettings.Default.session
+        Dim warnings As Integer = 0
+        Dim main As frmMain = MyProject.Forms.frmMain
+        Using Dialogs.Answer(Of frmSharewarewarning)(Sub(f)
+                                                         warnings += 1
+                                                         f.Close()
+                                                     End Sub)
+            main.Show()
+        End Using
+        Try
+            Dim settings As MySettings = MySettings.Default
+            Assert.NotEqual(0, settings.clientnumber)
+            Assert.Equal(settings.Evaluationstartdate.AddDays(30), settings.Evaluationenddate)
+            Assert.Equal(sessionBefore + 1, settings.session)
+            Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Image downloader")
+            Assert.True(Directory.Exists(folder))
+            Assert.Equal(folder, Path.GetFullPath(settings.Downloaddirectory.Replace("\", "/")))
+            Assert.False(settings.Timeexpired)
+            Assert.Equal(0, warnings)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+End Class
