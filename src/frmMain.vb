@@ -350,10 +350,9 @@ Public Class frmMain
             ' that marker and runs up to "\x26usg\x3d".
             htmlurl = str.Substring(firsthtmlendindex + 17, Htmlendindex - firsthtmlendindex - 17)
             position2 = Htmlendindex + 1
-            ' The extension is the last four characters of the link. "jpeg" becomes ".jpg", and
-            ' anything other than .jpg, .bmp, .png or .gif is saved as .jpg. This comparison is
-            ' case-sensitive, so ".JPG" also falls through to ".jpg".
-            fileextension = imgurl.Substring(imgurl.Length - 4)
+            ' The extension is the last four characters of the link, lowercased. "jpeg" becomes
+            ' ".jpg", and anything other than .jpg, .bmp, .png or .gif is saved as .jpg.
+            fileextension = imgurl.Substring(imgurl.Length - 4).ToLower
             If fileextension = "jpeg" Then
                 fileextension = ".jpg"
             End If
@@ -422,7 +421,7 @@ Public Class frmMain
         For K = 2 To totalpages
 
             ' The offset of page K is (K - 1) * 20, e.g. page 3 starts at 40.
-            completeurl = New Uri(completeurl.ToString & "&start=" & (K * 20 - 20).ToString)
+            Dim pageurl As New Uri(completeurl.ToString & "&start=" & (K * 20 - 20).ToString)
 
 
             htmlpage = tempfolder & "\downloadfile" & K.ToString & ".html"
@@ -430,7 +429,7 @@ Public Class frmMain
             Dim webClient As New System.Net.WebClient
             If stopdownload = True Then Exit Sub
 
-            webClient.DownloadFileAsync(completeurl, htmlpage)
+            webClient.DownloadFileAsync(pageurl, htmlpage)
 
             While webClient.IsBusy
                 Application.DoEvents()

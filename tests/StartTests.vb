@@ -8,7 +8,7 @@ Public Class StartTests
         Dim sessionBefore As Integer = MySettings.Default.session
         Dim warnings As Integer = 0
         Dim main As frmMain = MyProject.Forms.frmMain
-        Using Dialogs.Answer(Of frmSharewarewarning)(Sub(f)
+        Using Ui.Answer(Of frmSharewarewarning)(Sub(f)
                                                          warnings += 1
                                                          f.Close()
                                                      End Sub)
