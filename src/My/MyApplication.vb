@@ -49,7 +49,7 @@ Namespace My
                             ' ReadLine strips line breaks, so the whole log becomes one line.
                             Text += reader.ReadLine
                         End While
-                        msg.Body = My.Settings.clientnumber.ToString & " " & tz.StandardName & "," & "hours=" & ts.Hours.ToString & "," & frmMain.GetOSVersion.ToString & "," & Text
+                        msg.Body = My.Settings.clientnumber.ToString & " " & tz.StandardName & "," & "hours=" & ts.Hours.ToString & "," & frmMain.GetOSVersion & "," & Text
                         Dim sc As New System.Net.Mail.SmtpClient(My.Settings.SMTPServerName)
                         sc.Credentials = New System.Net.NetworkCredential(My.Settings.SMTPUserName, My.Settings.SMTPPassword)
                         sc.Send(msg)
