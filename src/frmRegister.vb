@@ -10,6 +10,24 @@ Partial Public Class frmRegister
     End Sub
 
 
+    ''' <summary>
+    ''' Both fields must be filled in. The vendor's licence server then says whether the code is
+    ''' valid for the name, and only a valid code registers this copy.
+    ''' </summary>
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If tboxFullname.Text = "" Or tboxRegistrationcode.Text = "" Then
+            MessageBox.Show("Please enter your full name and your registration code.")
+            Exit Sub
+        End If
+        If LicenseServer.IsValid(tboxFullname.Text, tboxRegistrationcode.Text) Then
+            My.Settings.registered = True
+            My.Settings.Fullname = tboxFullname.Text
+            Me.Close()
+        Else
+            MessageBox.Show("The registration code is not valid for this name.")
+        End If
+    End Sub
+
     Private Sub frmRegister_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 

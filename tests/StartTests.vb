@@ -5,6 +5,7 @@ Public Class StartTests
     <Fact>
     Public Sub FirstRunSetsUpTheTrialAndTheDownloadFolder()
         MySettings.Default.clientnumber = 0
+        MySettings.Default.Timeexpired = False
         Dim sessionBefore As Integer = MySettings.Default.session
         Dim warnings As Integer = 0
         Dim main As frmMain = MyProject.Forms.frmMain

@@ -6,11 +6,11 @@ Imports imagedownloader.My
 ''' </summary>
 Friend Module Ui
 
-    ' Answers the next dialog of type T that shows; disposing the returned timer stops waiting.
+    ' Answers the next modal dialog of type T that shows; disposing the returned timer stops waiting.
     Friend Function Answer(Of T As Form)(ByVal reply As Action(Of T)) As IDisposable
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Modal)
                                    If dialog IsNot Nothing AndAlso dialog.Visible Then
                                        timer.Stop()
                                        reply(dialog)
