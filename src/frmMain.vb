@@ -74,6 +74,8 @@ Public Class frmMain
         ' The download folder is reset to the default on every start, so a folder chosen with the
         ' Set button lasts only for this session.
         My.Settings.Downloaddirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Image downloader"
+        ' Mono's tool strip sizes the box by its text, so the inner box keeps the designed width.
+        tstrtboxTopic.TextBox.MinimumSize = New Size(300, 0)
         tstrtboxTopic.Focus()
         My.Settings.session = My.Settings.session + 1
 
@@ -271,6 +273,9 @@ Public Class frmMain
             tstrbtnGo.Enabled = True
             tstrbtnStop.Enabled = False
             tstrbttnSet.Enabled = True
+            tstrddbtnSize.Enabled = True
+            tstrddbtnfiletype.Enabled = True
+            tstrddbtnColortype.Enabled = True
             Exit Sub
         End If
 

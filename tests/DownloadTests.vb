@@ -39,6 +39,9 @@ Public Class DownloadTests
             main.tstrbtnGo.PerformClick()
             Assert.Equal("0 results found", main.lblTotaldownloads.Text)
             Assert.True(main.tstrbtnGo.Enabled)
+            Assert.True(main.tstrddbtnSize.Enabled)
+            Assert.True(main.tstrddbtnfiletype.Enabled)
+            Assert.True(main.tstrddbtnColortype.Enabled)
         Finally
             main.Close()
         End Try

@@ -25,6 +25,7 @@ Public Class StartTests
             Assert.Equal(folder, Path.GetFullPath(settings.Downloaddirectory.Replace("\", "/")))
             Assert.False(settings.Timeexpired)
             Assert.Equal(0, warnings)
+            Assert.Equal(300, main.tstrtboxTopic.Bounds.Width)
         Finally
             main.Close()
         End Try
