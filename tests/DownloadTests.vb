@@ -80,4 +80,51 @@ Public Class DownloadTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub StopEndsARunningDownload()
+        Dim main As frmMain = Ui.StartMain()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        MySettings.Default.Downloaddirectory = folder
+        AddHandler main.lblTotaldownloads.TextChanged, Sub()
+                                                            If main.lblTotaldownloads.Text.StartsWith("File: ") Then main.tstrbtnStop.PerformClick()
+                                                        End Sub
+        Try
+            main.tstrtboxTopic.Text = "tulip"
+            main.tstrbtnGo.PerformClick()
+            Assert.InRange(Directory.GetFiles(folder, "tulip*").Length, 1, 44)
+            Assert.True(main.tstrbtnGo.Enabled)
+            Assert.False(main.tstrbtnStop.Enabled)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SetPutsTheNextDownloadIntoTheChosenFolder()
+        Dim main As frmMain = Ui.StartMain()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Try
+            Using Ui.Answer(Of Form)(Sub(dialog)
+                                         main.fbdlgDownloadfolder.SelectedPath = folder
+                                         dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = "OK").PerformClick()
+                                     End Sub)
+                main.tstrbttnSet.PerformClick()
+            End Using
+            main.tstrtboxTopic.Text = "tulip"
+            main.tstrbtnGo.PerformClick()
+            Ui.WaitUntil(Function() main.lblTotaldownloads.Text = "File: 45/45")
+            Assert.Equal(45, Directory.GetFiles(folder, "tulip*").Length)
+            Assert.True(File.Exists(Path.Combine(folder, "$ - urllist.txt")))
+            Using Ui.Answer(Of Form)(Sub(dialog)
+                                         main.fbdlgDownloadfolder.SelectedPath = Path.GetTempPath()
+                                         dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Cancel").PerformClick()
+                                     End Sub)
+                main.tstrbttnSet.PerformClick()
+            End Using
+            Assert.Equal(folder, MySettings.Default.Downloaddirectory)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
 End Class
