@@ -248,24 +248,32 @@ Public Class frmMain
 
         Try
             Dim webClient As New System.Net.WebClient
+            ' The page has loaded, or has failed with its Error, once DownloadFileCompleted has run.
+            Dim pageresult As AsyncCompletedEventArgs = Nothing
+            AddHandler webClient.DownloadFileCompleted, Sub(s, args) pageresult = args
             If stopdownload = True Then Exit Sub
 
             webClient.DownloadFileAsync(completeurl, firstfile)
 
             ' DoEvents keeps the window responsive while the page loads. It is also the point
             ' where a Stop click or closing the form can run and set stopdownload.
-            While webClient.IsBusy
+            While pageresult Is Nothing
                 Application.DoEvents()
             End While
+            If pageresult.Error IsNot Nothing Then Throw pageresult.Error
         
         Catch ex As Exception
-
+            ' Without its first page the search has nothing to read, so it ends here as on Stop.
+            MsgBox(String.Format("The search failed: {0}", ex.Message))
+            tstrbtnStop_Click(sender, e)
+            Exit Sub
         End Try
 
         str = File.ReadAllText(firstfile)
 
 
-        If str.Contains("did not match any documents") Then
+        ' A page without the count marker has no results to read either.
+        If str.Contains("did not match any documents") Or Not str.Contains("maxLimit") Then
 
 
             lblTotaldownloads.Text = "0 results found"
@@ -279,8 +287,7 @@ Public Class frmMain
             Exit Sub
         End If
 
-        ' The count sits between the marker maxLimit and the next "span". If maxLimit is absent,
-        ' IndexOf returns -1 and the next IndexOf call throws.
+        ' The count sits between the marker maxLimit and the next "span".
         Firsthtmlendindex = str.IndexOf("maxLimit", 0, str.Length)
         spantext = str.IndexOf("span", Firsthtmlendindex)
 
@@ -344,6 +351,8 @@ Public Class frmMain
             ' "&". The 18 added below is the length of "/imgres?imgurl\x3d", so position1 lands on
             ' the first character of the image link.
             imageindex = str.IndexOf("/imgres?imgurl\x3d", position2)
+            ' A page with fewer entries than the count has no more links to read.
+            If imageindex = -1 Then Exit For
             position1 = imageindex + 18
             'imgrefurl
             firsthtmlendindex = str.IndexOf("\x26imgrefurl\x3d", position1 + 18)
@@ -432,13 +441,20 @@ Public Class frmMain
             htmlpage = tempfolder & "\downloadfile" & K.ToString & ".html"
 
             Dim webClient As New System.Net.WebClient
+            Dim pageresult As AsyncCompletedEventArgs = Nothing
+            AddHandler webClient.DownloadFileCompleted, Sub(s, args) pageresult = args
             If stopdownload = True Then Exit Sub
 
             webClient.DownloadFileAsync(pageurl, htmlpage)
 
-            While webClient.IsBusy
+            While pageresult Is Nothing
                 Application.DoEvents()
             End While
+            ' A page that fails to load ends the search; the images of the pages before it stay.
+            If pageresult.Error IsNot Nothing Then
+                MsgBox(String.Format("The search failed: {0}", pageresult.Error.Message))
+                Exit For
+            End If
 
             str = File.ReadAllText(htmlpage)
 
@@ -456,6 +472,7 @@ Public Class frmMain
             For i = 1 To images_page_one
 
                 imageindex = str.IndexOf("/imgres?imgurl\x3d", position2)
+                If imageindex = -1 Then Exit For
                 position1 = imageindex + 18
                 'imgrefurl
                 firsthtmlendindex = str.IndexOf("\x26imgrefurl\x3d", position1 + 18)

@@ -19,15 +19,21 @@ Public Class SearchServerFixture
         For Each image As String In Images
             File.WriteAllText(image, "the bytes of " & Path.GetFileName(image))
         Next
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
+        Dim port As Integer = FreePort()
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SearchServer.exe")
         server = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", exe, port, folder)) With {.UseShellExecute = False})
         WebRequest.DefaultWebProxy = New WebProxy("http://localhost:" & port)
         Ui.WaitUntil(Function() Answers(port))
     End Sub
+
+    ' A port of this machine that nothing listens on.
+    Friend Shared Function FreePort() As Integer
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Return port
+    End Function
 
     Private Shared Function Answers(ByVal port As Integer) As Boolean
         Try
