@@ -164,6 +164,9 @@ Public Class frmMain
     End Function
 
     Private Sub tstrbttnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbtnGo.Click
+        ' A Text of "" compares equal to Nothing in VB, so an empty topic ends here, before
+        ' anything is disabled.
+        If tstrtboxTopic.Text = Nothing Then Return
 
         tstrddbtnSize.Enabled = False
         tstrddbtnfiletype.Enabled = False
@@ -176,8 +179,6 @@ Public Class frmMain
         Filecounter = 0
         tstrbtnStop.Enabled = True
         tstrbtnGo.Enabled = False
-        ' A Text of "" compares equal to Nothing in VB, so an empty topic ends here.
-        If tstrtboxTopic.Text = Nothing Then Return
         lblTotaldownloads.Visible = False
         lblTotals.Visible = False
         Dim completeurl As Uri
@@ -193,9 +194,9 @@ Public Class frmMain
         Dim K As Integer
         Dim fileextension As String
         Dim images_page_one As Integer
-        ' Spaces become "+", as in a form-encoded query string. Other characters are passed as
-        ' typed.
-        Dim topic As String = tstrtboxTopic.Text.Replace(" ", "+")
+        ' The topic is form-encoded for the query string: spaces become "+", and "&", "#", "%" and
+        ' the like are escaped.
+        Dim topic As String = WebUtility.UrlEncode(tstrtboxTopic.Text)
 
         completeurl = New Uri("http://images.google.com/images?")
 
@@ -299,11 +300,11 @@ Public Class frmMain
 
         tboxtotalresults.Text = totalresults
 
-        ' Results are capped at 900 and pages at 48. Below the cap there are 20 results per page
-        ' plus one extra page, e.g. 45 results give 45 \ 20 + 1 = 3 pages and 40 results also give
-        ' 3.
+        ' Results are capped at 900, which take 900 \ 20 + 1 = 46 pages. Below the cap there are 20
+        ' results per page plus one extra page, e.g. 45 results give 45 \ 20 + 1 = 3 pages and 40
+        ' results also give 3.
         If totalresults >= 900 Then
-            totalpages = 48
+            totalpages = 46
         Else
             totalpages = totalresults \ 20 + 1
         End If
@@ -377,9 +378,10 @@ Public Class frmMain
             Dim fullpath As String = Nothing
 
             Try
-                ' The file name is the topic text followed by a three-digit running number, e.g.
-                ' image 7 becomes "topic007.jpg".
-                fullpath = My.Settings.Downloaddirectory & "\" & tstrtboxTopic.Text & i.ToString("000") & fileextension.ToLower
+                ' The file name is the topic text, with "_" for each character that no file name
+                ' may hold, followed by a three-digit running number, e.g. image 7 becomes
+                ' "topic007.jpg".
+                fullpath = My.Settings.Downloaddirectory & "\" & String.Join("_", tstrtboxTopic.Text.Split(Path.GetInvalidFileNameChars())) & i.ToString("000") & fileextension.ToLower
             Catch ex As Exception
 
             End Try
@@ -422,7 +424,9 @@ Public Class frmMain
                 End If
 
             Catch ex As Exception
-
+                ' A download that can't start is a finished attempt too, so the count still
+                ' reaches the total.
+                updatefiles(sender, Nothing)
             End Try
             ' The next search resumes just past this item's imgrefurl marker, so each pass of the
             ' loop takes the next image link in the page.
@@ -462,10 +466,10 @@ Public Class frmMain
             If K < totalpages Then
                 images_page_one = 20
             ElseIf K = totalpages Then
-                ' The last page takes the remainder, e.g. 45 results put 5 images on page 3. When
-                ' the total is an exact multiple of 20, this gives 0 and the loop for that page
-                ' does nothing.
-                images_page_one = totalresults Mod 20
+                ' The last page takes the remainder of the capped count, e.g. 45 results put 5
+                ' images on page 3. When that count is an exact multiple of 20, this gives 0 and the
+                ' loop for that page does nothing.
+                images_page_one = totalimagestodownload Mod 20
             End If
             position2 = 0
 
@@ -496,7 +500,7 @@ Public Class frmMain
                 Try
                     ' The running number continues across pages, e.g. page 2, image 5 gives 2 * 20
                     ' - 20 + 5 = 25, written as "025".
-                    fullpath = My.Settings.Downloaddirectory & "\" & tstrtboxTopic.Text & (K * 20 - 20 + i).ToString("000") & extension.ToLower
+                    fullpath = My.Settings.Downloaddirectory & "\" & String.Join("_", tstrtboxTopic.Text.Split(Path.GetInvalidFileNameChars())) & (K * 20 - 20 + i).ToString("000") & extension.ToLower
                 Catch ex As Exception
 
                 End Try
@@ -553,7 +557,7 @@ Public Class frmMain
                     End If
                     downfilestopwatch.Stop()
                 Catch ex As Exception
-
+                    updatefiles(sender, Nothing)
                 End Try
                 position2 = firsthtmlendindex + 1
 
@@ -565,6 +569,7 @@ Public Class frmMain
         tstrddbtnfiletype.Enabled = True
         tstrddbtnColortype.Enabled = True
         tstrbttnSet.Enabled = True
+        RemoveHandler tstrMain.MouseHover, AddressOf ww
         AddHandler tstrMain.MouseHover, AddressOf ww
     End Sub
     Private Sub ww(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -572,8 +577,8 @@ Public Class frmMain
 
     End Sub
     ''' <summary>
-    ''' This runs once for every finished download, whether it succeeded, failed or was cancelled.
-    ''' Filecounter therefore counts finished attempts, not saved files.
+    ''' This runs once for every finished download, whether it succeeded, failed, was cancelled or
+    ''' could not start. Filecounter therefore counts finished attempts, not saved files.
     ''' </summary>
     Private Sub updatefiles(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Filecounter = Filecounter + 1
