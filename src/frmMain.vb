@@ -163,7 +163,7 @@ Public Class frmMain
         Return Generator.Next(min, max)
     End Function
 
-    Private Sub tstrbttnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbtnGo.Click
+    Private Sub tstrbtnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbtnGo.Click
         ' A Text of "" compares equal to Nothing in VB, so an empty topic ends here, before
         ' anything is disabled.
         If tstrtboxTopic.Text = Nothing Then Return
@@ -569,10 +569,10 @@ Public Class frmMain
         tstrddbtnfiletype.Enabled = True
         tstrddbtnColortype.Enabled = True
         tstrbttnSet.Enabled = True
-        RemoveHandler tstrMain.MouseHover, AddressOf ww
-        AddHandler tstrMain.MouseHover, AddressOf ww
+        RemoveHandler tstrMain.MouseHover, AddressOf tstrMain_MouseHover
+        AddHandler tstrMain.MouseHover, AddressOf tstrMain_MouseHover
     End Sub
-    Private Sub ww(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tstrMain_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs)
         tstrMain.Select()
 
     End Sub
@@ -707,7 +707,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrmnuPreferences.Click
+    Private Sub tstrmnuPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrmnuPreferences.Click
         Dim Form5 As New frmPreferences
         Form5.Show()
 
