@@ -289,14 +289,14 @@ Public Class frmMain
         End If
 
         ' The count sits between the marker maxLimit and the next "span".
-        Firsthtmlendindex = str.IndexOf("maxLimit", 0, str.Length)
-        spantext = str.IndexOf("span", Firsthtmlendindex)
+        firsthtmlendindex = str.IndexOf("maxLimit", 0, str.Length)
+        spantext = str.IndexOf("span", firsthtmlendindex)
 
         ' The slice starts 10 characters after the start of maxLimit and ends just past the "sp"
         ' of span. Val keeps only the leading number, so trailing markup is ignored, and it gives
         ' 0 when no digit leads. Commas are removed first so "1,234" reads as 1234; with them, Val
         ' would stop at the comma and give 1.
-        totalresults = Val(str.Substring(Firsthtmlendindex + 10, spantext - Firsthtmlendindex - 8).Replace(",", ""))
+        totalresults = Val(str.Substring(firsthtmlendindex + 10, spantext - firsthtmlendindex - 8).Replace(",", ""))
 
         tboxtotalresults.Text = totalresults
 
