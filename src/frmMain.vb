@@ -193,7 +193,7 @@ Public Class frmMain
         Dim i As Integer
         Dim K As Integer
         Dim fileextension As String
-        Dim images_page_one As Integer
+        Dim imagesonpage As Integer
         ' The topic is form-encoded for the query string: spaces become "+", and "&", "#", "%" and
         ' the like are escaped.
         Dim topic As String = WebUtility.UrlEncode(tstrtboxTopic.Text)
@@ -327,11 +327,11 @@ Public Class frmMain
         ' Only a single page gets a partial count, e.g. 7 results give 7 images. Zero results give
         ' 0 and the loop below does nothing.
         If totalpages = 1 Then
-            images_page_one = totalresults Mod 20
-        Else : images_page_one = 20
+            imagesonpage = totalresults Mod 20
+        Else : imagesonpage = 20
         End If
 
-        tboximagespageone.Text = images_page_one
+        tboximagespageone.Text = imagesonpage
 
         position2 = 0
         filestopwatch.Start()
@@ -347,7 +347,7 @@ Public Class frmMain
 
         End If
 
-        For i = 1 To images_page_one
+        For i = 1 To imagesonpage
             ' The markers are escaped in the page source, with \x3d standing for "=" and \x26 for
             ' "&". The 18 added below is the length of "/imgres?imgurl\x3d", so position1 lands on
             ' the first character of the image link.
@@ -464,16 +464,16 @@ Public Class frmMain
 
 
             If K < totalpages Then
-                images_page_one = 20
+                imagesonpage = 20
             ElseIf K = totalpages Then
                 ' The last page takes the remainder of the capped count, e.g. 45 results put 5
                 ' images on page 3. When that count is an exact multiple of 20, this gives 0 and the
                 ' loop for that page does nothing.
-                images_page_one = totalimagestodownload Mod 20
+                imagesonpage = totalimagestodownload Mod 20
             End If
             position2 = 0
 
-            For i = 1 To images_page_one
+            For i = 1 To imagesonpage
 
                 imageindex = str.IndexOf("/imgres?imgurl\x3d", position2)
                 If imageindex = -1 Then Exit For
