@@ -715,13 +715,10 @@ Public Class frmMain
 
     Private Sub tstrbttnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbttnSet.Click
         Dim result As DialogResult = fbdlgDownloadfolder.ShowDialog()
-        Dim path As String = Nothing
 
         If result = Windows.Forms.DialogResult.OK Then
 
-            path = fbdlgDownloadfolder.SelectedPath
-
-            My.Settings.Downloaddirectory = path
+            My.Settings.Downloaddirectory = fbdlgDownloadfolder.SelectedPath
 
 
         End If

@@ -11,13 +11,13 @@ Namespace My
                 ' sessionend is saved before the duration is taken, so DateDiff counts whole
                 ' seconds from sessionstart to now. For example, a 2 min 5 s session logs "->125".
                 My.Settings.sessionend = Date.Now
-                Dim fileName As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.ToString + "\sessions.txt"
+                Dim fileName As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\sessions.txt"
                 Dim fileStream As IO.StreamWriter = IO.File.AppendText(fileName)
 
                 Try
                     ' Each entry ends in two spaces, which keep entries apart once the lines are
                     ' joined for the mail body.
-                    fileStream.WriteLine(Format(Date.Now, "dd MMM").ToString & "->" & DateDiff(DateInterval.Second, My.Settings.sessionstart, My.Settings.sessionend).ToString & "  ")
+                    fileStream.WriteLine(Format(Date.Now, "dd MMM") & "->" & DateDiff(DateInterval.Second, My.Settings.sessionstart, My.Settings.sessionend).ToString & "  ")
                 Catch ex As Exception
 
                 End Try
@@ -39,9 +39,8 @@ Namespace My
                         If My.Settings.session = 1 Then msg.Subject = "First run"
                         If My.Settings.session = 7 Then msg.Subject = "7th run"
                         Dim tz As TimeZone = TimeZone.CurrentTimeZone
-                        Dim d As DateTime = DateTime.Now
                         ' ts.Hours drops minutes, so a +5:30 offset reports hours=5.
-                        Dim ts As TimeSpan = tz.GetUtcOffset(d)
+                        Dim ts As TimeSpan = tz.GetUtcOffset(DateTime.Now)
 
                         Dim reader As New IO.StreamReader(fileName)
                         Dim Text As String = Nothing
