@@ -694,8 +694,8 @@ Public Class frmMain
             My.Settings.lbllicense = False
         End If
 
-        Dim Form2 As New frmSharewarewarning
-        Form2.ShowDialog()
+        Dim frm As New frmSharewarewarning
+        frm.ShowDialog()
 
     End Sub
 
@@ -708,8 +708,8 @@ Public Class frmMain
     End Sub
 
     Private Sub tstrmnuPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrmnuPreferences.Click
-        Dim Form5 As New frmPreferences
-        Form5.Show()
+        Dim frm As New frmPreferences
+        frm.Show()
 
     End Sub
 
