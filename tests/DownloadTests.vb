@@ -84,7 +84,7 @@ Public Class DownloadTests
     <Fact>
     Public Sub StopEndsARunningDownload()
         Dim main As frmMain = Ui.StartMain()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim folder As String = Ui.NewFolder()
         MySettings.Default.Downloaddirectory = folder
         AddHandler main.lblTotaldownloads.TextChanged, Sub()
                                                             If main.lblTotaldownloads.Text.StartsWith("File: ") Then main.tstrbtnStop.PerformClick()
@@ -103,7 +103,7 @@ Public Class DownloadTests
     <Fact>
     Public Sub SetPutsTheNextDownloadIntoTheChosenFolder()
         Dim main As frmMain = Ui.StartMain()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim folder As String = Ui.NewFolder()
         Try
             Using Ui.Answer(Of Form)(Sub(dialog)
                                          main.fbdlgDownloadfolder.SelectedPath = folder
@@ -167,7 +167,7 @@ Public Class DownloadTests
     Public Sub PagesAreReadOnlyAsFarAsTheirCountAndLinksGo()
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
         Dim main As frmMain = Ui.StartMain()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim folder As String = Ui.NewFolder()
         MySettings.Default.Downloaddirectory = folder
         Try
             ' The count says 25, and the two pages link 18 and 2 images.

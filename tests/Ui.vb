@@ -30,6 +30,11 @@ Friend Module Ui
         End While
     End Sub
 
+    ' Makes a new empty folder under the temporary folder and returns its full path.
+    Friend Function NewFolder() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    End Function
+
     ' Shows a new main form inside the trial, so that its Load shows no warning.
     Friend Function StartMain() As frmMain
         MySettings.Default.Evaluationenddate = Date.Now.AddDays(10)
